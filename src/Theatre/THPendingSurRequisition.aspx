@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" CodeFile="THPendingSurRequisition.aspx.vb"
+<%@ Page Language="VB" AutoEventWireup="false" CodeBehind="THPendingSurRequisition.aspx.vb"
     Inherits="Theatre_Default" MasterPageFile="~/Theatre/TheatreMaster.master" Title="" %>
 
 <asp:Content ID="Content1" runat="server" ContentPlaceHolderID="head">
