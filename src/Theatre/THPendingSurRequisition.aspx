@@ -124,6 +124,26 @@
                     <div id="DivRepeater" runat="server">
                         <asp:Repeater ID="rptPendingSurgeryRequisition" runat="server">
                             <HeaderTemplate>
+                                <table id="tblPendingSurgeryRequisition" class="display">
+                                    <thead>
+                                        <tr>
+                                            <th>#</th>
+                                            <th>Alias</th>
+                                            <th>Patient ID</th>
+                                            <th>Patient Name</th>
+                                            <th>IP #</th>
+                                            <th>Requested</th>
+                                            <th>Summary</th>
+                                            <th>Surgery</th>
+                                            <th>Surgery Date</th>
+                                            <th>Surgeon</th>
+                                            <th>Package</th>
+                                            <th>Doctor</th>
+                                            <th>Flags</th>
+                                            <th>Status</th>
+                                        </tr>
+                                    </thead>
+                                    <tbody>
                             </HeaderTemplate>
                             <ItemTemplate>
                                 <tr>
@@ -310,6 +330,7 @@
                         <span style="font-size: medium; color: rgb(255, 255, 255);">No Pending
                             Request Found</span>
                     </div>
+                <div class='SummaryMain VVIPSUM Type'>
                 <div id="divVvipReq" runat="server" class='SummaryCount vvipsub'>
                         0
                     </div>
@@ -394,6 +415,7 @@
                     class=" Renovation Legend ">
                     AD<span runat="server" id="SpnDeleted" style="" class="Datacount">0</span>
                 </div>
+                <div>
                 Remarks
                 <textarea id="txtremarks" runat="server" name="txtremarks" rows="2" autocomplete="off" spellcheck="false"
                     class="Dictionary Mandatory" maxlength="500" style="width: 98%;
