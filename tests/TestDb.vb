@@ -8,15 +8,7 @@ Imports Npgsql
 ''' </summary>
 Public Module TestDb
     Public Sub Execute(ByVal sql As String, ByVal ParamArray values() As Object)
-        Using connection As New NpgsqlConnection(ConfigurationManager.ConnectionStrings("CAS").ConnectionString)
-            connection.Open()
-            Using command As New NpgsqlCommand(sql, connection)
-                For i As Integer = 0 To values.Length - 1
-                    command.Parameters.AddWithValue("p" & i, If(values(i), DBNull.Value))
-                Next
-                command.ExecuteNonQuery()
-            End Using
-        End Using
+        Scalar(sql, values)
     End Sub
 
     Public Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
@@ -24,7 +16,7 @@ Public Module TestDb
             connection.Open()
             Using command As New NpgsqlCommand(sql, connection)
                 For i As Integer = 0 To values.Length - 1
-                    command.Parameters.AddWithValue("p" & i, values(i))
+                    command.Parameters.AddWithValue("p" & i, If(values(i), DBNull.Value))
                 Next
                 Return command.ExecuteScalar()
             End Using
