@@ -38,7 +38,7 @@ PATH="$root/stubs:$PATH" MONO_IOMAP=all setsid fastcgi-mono-server4 /application
 echo $! > "$run/fastcgi.pid"
 nginx -c "$run/nginx.conf"
 for _ in $(seq 1 60); do
-  curl -s -o /dev/null "http://localhost:$site_port/SignIn.aspx" && break
+  curl -sf -o /dev/null "http://localhost:$site_port/SignIn.aspx" && break
   sleep 1
 done
 echo "Open http://localhost:$site_port/SignIn.aspx"

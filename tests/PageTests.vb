@@ -15,7 +15,7 @@ Public Class PageTests
         TestDb.AddRequest("2", "100", Today.AddHours(10), "R", "PRC_PRIMARY", "N", "SRC_DESC", "KNEE DRESSING")
         TestDb.AddRequest("3", "101", Today.AddDays(3), "A", "PT_NO", "MH00000045", "PTC_PTNAME", "BOB", "PTC_TYPE", "VI",
                           "PACKAGE", "HERNIA PKG", "SRC_DESC", "HERNIA REPAIR", "SRC_ASSESSTATUS", "C")
-        TestDb.AddRequest("4", "102", Today.AddDays(7).AddHours(23), "R", "PT_NO", "MH00000002", "PTC_PTNAME", "CARL",
+        TestDb.AddRequest("4", "102", Today.AddDays(7).AddHours(23), "R", "PT_NO", "MH00000002", "PTC_PTNAME", "CARL O'NEIL",
                           "IP_NO", "MH" & Year & "000045", "SRC_DESC", "APPENDECTOMY")
         TestDb.AddRequest("5", "103", Today.AddDays(8), "R")
         TestDb.AddRequest("6", "104", Today.AddDays(-1), "A")
@@ -43,6 +43,7 @@ Public Class PageTests
         Assert.Contains("Vulnerable InfectionFlag", site.Row("3"))
         Assert.DoesNotContain("Contagious", site.Row("3"))
         Assert.DoesNotContain("InfectionFlag", site.Row("4"))
+        Assert.Contains("title='CARL O&#39;NEIL'", site.Row("4"))
         Assert.Contains("DivMultipleSur", site.Row("1"))
         Assert.Contains("display:block; color:red", site.Row("1"))
         Assert.NotNull(site.Text("DivAssPending"))
@@ -93,6 +94,7 @@ Public Class PageTests
     <InlineData("PW", "txtID", "0045", "3")>
     <InlineData("IP", "txtID", "000001", "1")>
     <InlineData("PW", "txtPtName", "AR", "4")>
+    <InlineData("PW", "txtPtName", "O'NEIL", "4")>
     <InlineData("PW", "txtPackage", "PKG", "1,3")>
     <InlineData("PW", "txtSurgery", "HERNIA", "3")>
     Public Sub SearchNarrowsByEachBox(ByVal selection As String, ByVal box As String, ByVal value As String, ByVal rows As String)
@@ -141,12 +143,13 @@ Public Class PageTests
     <InlineData("Machine", "InsertMachine('C-ARM','E1');", "ARM")>
     <InlineData("ContrastAgent", "InsertContrastAgent('IODINE','C1');", "IOD")>
     <InlineData("FilimDetails", "InsertFilimDetails('FILM 10X12','F1');", "10X")>
+    <InlineData("FilimDetails", "InsertFilimDetails('FILM 14\&quot;X17\&quot;','F2');", "14")>
     <InlineData("AnaesTypes", "InsertAnaesthesiaType('SPINAL','A2');", "spin")>
     <InlineData("Medicines", "InsertMedicines('I1','PARACETAMOL');", "para")>
     Public Sub LoadAjaxServesEachPickList(ByVal type As String, ByVal item As String, ByVal filter As String)
         TestDb.Execute("INSERT INTO DOCTORMAST VALUES ('D1', 'DR RAO', 'R', 'MH'), ('D2', 'DR RAMAN', 'R', 'KH')")
         TestDb.Execute("INSERT INTO CONTRASTMAST VALUES ('C1', 'IODINE', 'MH'), ('C2', 'IODINE 2', 'KH')")
-        TestDb.Execute("INSERT INTO FILMMAST VALUES ('F1', 'FILM 10X12'), ('F2', 'FILM 14X17')")
+        TestDb.Execute("INSERT INTO FILMMAST VALUES ('F1', 'FILM 10X12'), ('F2', 'FILM 14""X17""')")
         TestDb.Execute("INSERT INTO ITEMMAST VALUES ('I1', 'PARACETAMOL', 'MH'), ('I2', 'PARACETAMOL 2', 'KH')")
         TestDb.Execute("INSERT INTO EQUIPMENTMAST VALUES ('E1', 'C-ARM', 'R'), ('E2', 'C-ARM 2', 'C')")
         TestDb.Execute("INSERT INTO ANAESTHESIAMAST VALUES ('A1', 'GENERAL'), ('A2', 'SPINAL')")

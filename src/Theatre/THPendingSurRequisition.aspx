@@ -154,9 +154,9 @@
                                         <input id="hidSlno" type="hidden" runat="server" value='<%#Container.ItemIndex + 1%>' />
                                     </td>
                                     <td style="" class='BtnTrBooking' data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
-                                        title='<%#Container.DataItem("NSC_ALIAS")%>' data-srslno='<%#Container.DataItem("sr_slno")%>'
+                                        title='<%#HttpUtility.HtmlEncode(Container.DataItem("NSC_ALIAS"))%>' data-srslno='<%#Container.DataItem("sr_slno")%>'
                                         data-time='<%#CDate(Container.DataItem("RQ_SURDATE")).ToString("dd/MM/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture)%>'>
-                                        <%#TrimString(Container.DataItem("NSC_ALIAS"), 15)%>
+                                        <%#HttpUtility.HtmlEncode(TrimString(Container.DataItem("NSC_ALIAS"), 15))%>
                                         <input id="hidPtno" type="hidden" runat="server" value='<%#Container.DataItem("NSC_ALIAS")%>' />
                                         <input id="hidsr_slno" type="hidden" runat="server" value='<%#Container.DataItem("sr_slno")%>' />
                                     </td>
@@ -166,10 +166,10 @@
                                         <%#Container.DataItem("PT_NO")%>
                                         <input id="hidPatientNo" type="hidden" runat="server" value='<%#Container.DataItem("PT_NO")%>' />
                                     </td>
-                                    <td style="" title='<%#Container.DataItem("PTC_PTNAME")%>' class='BtnTrBooking'
+                                    <td style="" title='<%#HttpUtility.HtmlEncode(Container.DataItem("PTC_PTNAME"))%>' class='BtnTrBooking'
                                         data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>' data-srslno='<%#Container.DataItem("sr_slno")%>'
                                         data-time='<%#CDate(Container.DataItem("RQ_SURDATE")).ToString("dd/MM/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture)%>'>
-                                        <%#Container.DataItem("PTC_PTNAME")%>
+                                        <%#HttpUtility.HtmlEncode(Container.DataItem("PTC_PTNAME"))%>
                                     </td>
                                     <td style="" class='BtnTrBooking' data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
                                         title='<%#Container.DataItem("ip_no")%>' data-srslno='<%#Container.DataItem("sr_slno")%>'
@@ -188,35 +188,35 @@
                                             style="margin-top: 2px; margin-left: 5px; margin-right: 5px; display: inline;
                                             height: 11px; padding: 3px;" />
                                     </td>
-                                    <td style="" title='<%#Container.DataItem("SRC_DESC")%>' class='BtnTrBooking' data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
+                                    <td style="" title='<%#HttpUtility.HtmlEncode(Container.DataItem("SRC_DESC"))%>' class='BtnTrBooking' data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
                                         data-srslno='<%#Container.DataItem("sr_slno")%>' data-time='<%#CDate(Container.DataItem("RQ_SURDATE")).ToString("dd/MM/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture)%>'>
                                         <div id="DivMultipleSur" title="Multiple Surgery Request" class="Legend "                                                 
                                                style='<%#IIf(Container.DataItem("surgerycnt") > 1, "display:block; color:red; margin-top: -2px;padding:2px;float:left;width: 8px;margin-right:2px;", "display:none;")%>'>
                                                 <b>M</b>
                                                 </div>
-                                        <%#TrimString(Container.DataItem("SRC_DESC"), 40)%>
+                                        <%#HttpUtility.HtmlEncode(TrimString(Container.DataItem("SRC_DESC"), 40))%>
                                     </td>
                                     <td style="" class='BtnTrBooking' data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
                                         title='<%#CDate(Container.DataItem("RQ_SURDATE")).ToString("dd/MM/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture)%>'
                                         data-srslno='<%#Container.DataItem("sr_slno")%>' data-time='<%#CDate(Container.DataItem("RQ_SURDATE")).ToString("dd/MM/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture)%>'>
                                         <%#CDate(Container.DataItem("RQ_SURDATE")).ToString("dd/MM/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture)%>
                                     </td>
-                                    <td style="" title='<%#Container.DataItem("doc_name")%>' class='BtnTrBooking' data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
+                                    <td style="" title='<%#HttpUtility.HtmlEncode(Container.DataItem("doc_name"))%>' class='BtnTrBooking' data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
                                         data-srslno='<%#Container.DataItem("sr_slno")%>' data-time='<%#CDate(Container.DataItem("RQ_SURDATE")).ToString("dd/MM/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture)%>'>
-                                        <%#TrimString(Container.DataItem("doc_name"), 40)%>
+                                        <%#HttpUtility.HtmlEncode(TrimString(Container.DataItem("doc_name"), 40))%>
                                     </td>
-                                    <td style="" title='<%#Container.DataItem("Package")%>' class='BtnTrBooking' data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
+                                    <td style="" title='<%#HttpUtility.HtmlEncode(Container.DataItem("Package"))%>' class='BtnTrBooking' data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
                                         data-srslno='<%#Container.DataItem("sr_slno")%>' data-time='<%#CDate(Container.DataItem("RQ_SURDATE")).ToString("dd/MM/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture)%>'>
-                                        <%#TrimString(Container.DataItem("Package"), 40)%>
+                                        <%#HttpUtility.HtmlEncode(TrimString(Container.DataItem("Package"), 40))%>
                                     </td>
-                                    <td class='BtnTrBooking' style="" title='<%#Container.DataItem("DocName")%>' data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
+                                    <td class='BtnTrBooking' style="" title='<%#HttpUtility.HtmlEncode(Container.DataItem("DocName"))%>' data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
                                         data-srslno='<%#Container.DataItem("sr_slno")%>' data-time='<%#CDate(Container.DataItem("RQ_SURDATE")).ToString("dd/MM/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture)%>'>
-                                        <%#TrimString(Container.DataItem("DocName"), 40)%>
+                                        <%#HttpUtility.HtmlEncode(TrimString(Container.DataItem("DocName"), 40))%>
                                     </td>
                                     
                                     <td id="tdIcons" style="" data-uniquesrslno='<%#Container.DataItem("SR_SLNOUQ")%>'
                                         data-ptno='<%#Container.DataItem("PT_NO")%>' data-ipno='<%#Container.DataItem("ip_no")%>'
-                                        data-srslno='<%#Container.DataItem("sr_slno")%>' data-docname='<%#TrimString(Container.DataItem("doc_name"), 15)%>'
+                                        data-srslno='<%#Container.DataItem("sr_slno")%>' data-docname='<%#HttpUtility.HtmlEncode(TrimString(Container.DataItem("doc_name"), 15))%>'
                                         data-requested='<%#Container.DataItem("RQ_DATE")%>' data-sheduled='<%#CDate(Container.DataItem("RQ_SURDATE")).ToString("dd/MM/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture)%>'>
                                         <img src="../img/view.png" alt="" title="View" style="display: inline-block;" class="ViewTrBooking" />
                                         

@@ -252,41 +252,41 @@ Partial Class Theatre_Default
                     If _filterSTR.Length > 0 Then
                         ' Here the ID is matched on any part of ip_no. When FillRepeater ran
                         ' first, the box already holds the converted number.
-                        _filterSTR = _filterSTR.Append(" ip_no like '%" + txtID.Value.Trim + "%'")
+                        _filterSTR = _filterSTR.Append(" ip_no like '%" + txtID.Value.Trim.Replace("'", "''") + "%'")
                     Else
-                        _filterSTR = _filterSTR.Append(" ip_no like '%" + txtID.Value.Trim + "%' ")
+                        _filterSTR = _filterSTR.Append(" ip_no like '%" + txtID.Value.Trim.Replace("'", "''") + "%' ")
                     End If
                 End If
             ElseIf cmbWiseSelection.Value = "PW" Then
                 If txtID.Value.Trim.Length > 0 Then
                     If _filterSTR.Length > 0 Then
-                        _filterSTR = _filterSTR.Append(" and PT_NO like '%" + txtID.Value.Trim + "%' ")
+                        _filterSTR = _filterSTR.Append(" and PT_NO like '%" + txtID.Value.Trim.Replace("'", "''") + "%' ")
                     Else
-                        _filterSTR = _filterSTR.Append(" PT_NO like '%" + txtID.Value.Trim + "%' ")
+                        _filterSTR = _filterSTR.Append(" PT_NO like '%" + txtID.Value.Trim.Replace("'", "''") + "%' ")
                     End If
 
                 End If
             End If
             If txtPtName.Value.Trim.Length > 0 Then
                 If _filterSTR.Length > 0 Then
-                    _filterSTR = _filterSTR.Append(" and PTC_PTNAME like '%" + txtPtName.Value.Trim + "%' ")
+                    _filterSTR = _filterSTR.Append(" and PTC_PTNAME like '%" + txtPtName.Value.Trim.Replace("'", "''") + "%' ")
                 Else
-                    _filterSTR = _filterSTR.Append(" PTC_PTNAME like '%" + txtPtName.Value.Trim + "%' ")
+                    _filterSTR = _filterSTR.Append(" PTC_PTNAME like '%" + txtPtName.Value.Trim.Replace("'", "''") + "%' ")
                 End If
             End If
 
             If txtPackage.Value.Trim.Length > 0 Then
                 If _filterSTR.Length > 0 Then
-                    _filterSTR = _filterSTR.Append(" and Package like '%" + txtPackage.Value.Trim + "%' ")
+                    _filterSTR = _filterSTR.Append(" and Package like '%" + txtPackage.Value.Trim.Replace("'", "''") + "%' ")
                 Else
-                    _filterSTR = _filterSTR.Append(" Package like '%" + txtPackage.Value.Trim + "%' ")
+                    _filterSTR = _filterSTR.Append(" Package like '%" + txtPackage.Value.Trim.Replace("'", "''") + "%' ")
                 End If
             End If
             If txtSurgery.Value.Trim.Length > 0 Then
                 If _filterSTR.Length > 0 Then
-                    _filterSTR = _filterSTR.Append(" and SRC_DESC like '%" + txtSurgery.Value.Trim + "%' ")
+                    _filterSTR = _filterSTR.Append(" and SRC_DESC like '%" + txtSurgery.Value.Trim.Replace("'", "''") + "%' ")
                 Else
-                    _filterSTR = _filterSTR.Append(" SRC_DESC like '%" + txtSurgery.Value.Trim + "%' ")
+                    _filterSTR = _filterSTR.Append(" SRC_DESC like '%" + txtSurgery.Value.Trim.Replace("'", "''") + "%' ")
                 End If
             End If
 
@@ -410,6 +410,9 @@ Partial Class Theatre_Default
                 SpnHp.InnerText = 0
                 SpnIp.InnerText = 0
                 SpnOp.InnerText = 0
+                SpnPending.InnerText = 0
+                SpnCompleted.InnerText = 0
+                SpnDeleted.InnerText = 0
 
                 DivNoData.Visible = True
                 DivRepeater.Visible = False
@@ -451,11 +454,11 @@ Partial Class Theatre_Default
         End If
     End Function
     ''' <summary>
-    ''' Encodes a value for use inside the single-quoted JavaScript arguments of the onclick
-    ''' handlers. Nothing and DBNull become an empty string.
+    ''' Encodes a value for use inside the single-quoted JavaScript arguments of the double-quoted
+    ''' onclick attributes. Nothing and DBNull become an empty string.
     ''' </summary>
     Private Shared Function ScriptArg(ByVal value As Object) As String
-        Return HttpUtility.JavaScriptStringEncode(Convert.ToString(value))
+        Return HttpUtility.HtmlAttributeEncode(HttpUtility.JavaScriptStringEncode(Convert.ToString(value)))
     End Function
 
     ''' <summary>
@@ -542,7 +545,7 @@ Partial Class Theatre_Default
                     End If
                     For Each _Row As DataRow In _dtList.Rows
 
-                        str.AppendLine("<li><a href='javascript:void(0)' onclick=""javascript:InsertMachine('" & ScriptArg(_Row("EQ_NAME")) & "','" & ScriptArg(_Row("EQ_CODE")) & "');"">" & HighlightFilter(_Row("EQ_NAME").ToString(), paramData("sFilter").Replace(".", "\.").Replace("'", "''"), paramData("sFilter")) & "</a></li>")
+                        str.AppendLine("<li><a href='javascript:void(0)' onclick=""javascript:InsertMachine('" & ScriptArg(_Row("EQ_NAME")) & "','" & ScriptArg(_Row("EQ_CODE")) & "');"">" & HighlightFilter(_Row("EQ_NAME").ToString(), paramData("sFilter").Replace(".", "\."), paramData("sFilter")) & "</a></li>")
 
                     Next
                     If _dtList.Rows.Count > 0 Then
@@ -557,7 +560,7 @@ Partial Class Theatre_Default
                         str.AppendLine("<Ul>")
                     End If
                     For Each _Row As DataRow In _dtList.Rows
-                        str.AppendLine("<li><a href='javascript:void(0)' onclick=""javascript:InsertContrastAgent('" & ScriptArg(_Row("pdc_desc")) & "','" & ScriptArg(_Row("pd_Code")) & "');"">" & HighlightFilter(_Row("pdc_desc").ToString(), paramData("sFilter").Replace(".", "\.").Replace("'", "''"), paramData("sFilter")) & "</a></li>")
+                        str.AppendLine("<li><a href='javascript:void(0)' onclick=""javascript:InsertContrastAgent('" & ScriptArg(_Row("pdc_desc")) & "','" & ScriptArg(_Row("pd_Code")) & "');"">" & HighlightFilter(_Row("pdc_desc").ToString(), paramData("sFilter").Replace(".", "\."), paramData("sFilter")) & "</a></li>")
                     Next
                     If _dtList.Rows.Count > 0 Then
                         str.AppendLine("</Ul>")
@@ -571,7 +574,7 @@ Partial Class Theatre_Default
                         str.AppendLine("<Ul>")
                     End If
                     For Each _Row As DataRow In _dtList.Rows
-                        str.AppendLine("<li><a href='javascript:void(0)' onclick=""javascript:InsertFilimDetails('" & ScriptArg(_Row("flc_desc")) & "','" & ScriptArg(_Row("fl_Code")) & "');"">" & HighlightFilter(_Row("flc_desc").ToString(), paramData("sFilter").Replace(".", "\.").Replace("'", "''"), paramData("sFilter")) & "</a></li>")
+                        str.AppendLine("<li><a href='javascript:void(0)' onclick=""javascript:InsertFilimDetails('" & ScriptArg(_Row("flc_desc")) & "','" & ScriptArg(_Row("fl_Code")) & "');"">" & HighlightFilter(_Row("flc_desc").ToString(), paramData("sFilter").Replace(".", "\."), paramData("sFilter")) & "</a></li>")
                     Next
                     If _dtList.Rows.Count > 0 Then
                         str.AppendLine("</Ul>")
