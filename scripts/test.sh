@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Installs what is missing, builds, starts the database and the site (scripts/serve.sh), runs the
 # xunit tests under Mono and the browser tests in headless Chromium, and stops the site.
-# Ends with the line "N passed, N failed".
+# Ends with the line "N passed, N failed, N skipped".
 set -euo pipefail
 root=$(cd "$(dirname "$0")/.." && pwd)
 cd "$root"
