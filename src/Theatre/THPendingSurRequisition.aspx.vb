@@ -41,7 +41,7 @@ Partial Class Theatre_Default
     Private Sub FillRepeater()
 
 
-        Dim dtPendingReq As New DataTable
+        Dim dtPendingReq As DataTable
         Dim _thBLL As New TheaterBLL
         Try
             ' Single quotes are removed because these values are placed inside quoted literals in
@@ -94,14 +94,12 @@ Partial Class Theatre_Default
             If dtPendingReq.Rows.Count > 0 Then
 
                 Dim _filterdata As String = ""
-                Dim _IPNO As String
 
                 ' IP IDs are normalised by IPNoConvert and matched exactly. The converted number
                 ' is written back so the box shows the full form.
                 If cmbWiseSelection.Value = "IP" Then
                     If txtID.Value.Trim.Length > 0 Then
-                        _IPNO = IPNoConvert(txtID.Value)
-                        txtID.Value = _IPNO
+                        txtID.Value = IPNoConvert(txtID.Value)
                         If _filterdata.Trim.Length > 0 Then
                             _filterdata = _filterdata + " AND IP_NO = '" + txtID.Value.Trim + "' "
                         Else
@@ -214,7 +212,7 @@ Partial Class Theatre_Default
     ''' </summary>
     Private Sub LoadCount()
 
-        Dim dtPendingReq As New DataTable
+        Dim dtPendingReq As DataTable
         Dim _thBLL As New TheaterBLL
         Try
 
@@ -245,48 +243,47 @@ Partial Class Theatre_Default
             dtPendingReq = _thBLL.GetSurgeryPendingRequesition(strCriteria.Trim())
 
             Dim _filterSTR As New StringBuilder
-            Dim _IPNO As String
 
             If cmbWiseSelection.Value = "IP" Then
                 If txtID.Value.Trim.Length > 0 Then
                     If _filterSTR.Length > 0 Then
                         ' Here the ID is matched on any part of ip_no. When FillRepeater ran
                         ' first, the box already holds the converted number.
-                        _filterSTR = _filterSTR.Append(" ip_no like '%" + txtID.Value.Trim.Replace("'", "''") + "%'")
+                        _filterSTR.Append(" ip_no like '%" + txtID.Value.Trim.Replace("'", "''") + "%'")
                     Else
-                        _filterSTR = _filterSTR.Append(" ip_no like '%" + txtID.Value.Trim.Replace("'", "''") + "%' ")
+                        _filterSTR.Append(" ip_no like '%" + txtID.Value.Trim.Replace("'", "''") + "%' ")
                     End If
                 End If
             ElseIf cmbWiseSelection.Value = "PW" Then
                 If txtID.Value.Trim.Length > 0 Then
                     If _filterSTR.Length > 0 Then
-                        _filterSTR = _filterSTR.Append(" and PT_NO like '%" + txtID.Value.Trim.Replace("'", "''") + "%' ")
+                        _filterSTR.Append(" and PT_NO like '%" + txtID.Value.Trim.Replace("'", "''") + "%' ")
                     Else
-                        _filterSTR = _filterSTR.Append(" PT_NO like '%" + txtID.Value.Trim.Replace("'", "''") + "%' ")
+                        _filterSTR.Append(" PT_NO like '%" + txtID.Value.Trim.Replace("'", "''") + "%' ")
                     End If
 
                 End If
             End If
             If txtPtName.Value.Trim.Length > 0 Then
                 If _filterSTR.Length > 0 Then
-                    _filterSTR = _filterSTR.Append(" and PTC_PTNAME like '%" + txtPtName.Value.Trim.Replace("'", "''") + "%' ")
+                    _filterSTR.Append(" and PTC_PTNAME like '%" + txtPtName.Value.Trim.Replace("'", "''") + "%' ")
                 Else
-                    _filterSTR = _filterSTR.Append(" PTC_PTNAME like '%" + txtPtName.Value.Trim.Replace("'", "''") + "%' ")
+                    _filterSTR.Append(" PTC_PTNAME like '%" + txtPtName.Value.Trim.Replace("'", "''") + "%' ")
                 End If
             End If
 
             If txtPackage.Value.Trim.Length > 0 Then
                 If _filterSTR.Length > 0 Then
-                    _filterSTR = _filterSTR.Append(" and Package like '%" + txtPackage.Value.Trim.Replace("'", "''") + "%' ")
+                    _filterSTR.Append(" and Package like '%" + txtPackage.Value.Trim.Replace("'", "''") + "%' ")
                 Else
-                    _filterSTR = _filterSTR.Append(" Package like '%" + txtPackage.Value.Trim.Replace("'", "''") + "%' ")
+                    _filterSTR.Append(" Package like '%" + txtPackage.Value.Trim.Replace("'", "''") + "%' ")
                 End If
             End If
             If txtSurgery.Value.Trim.Length > 0 Then
                 If _filterSTR.Length > 0 Then
-                    _filterSTR = _filterSTR.Append(" and SRC_DESC like '%" + txtSurgery.Value.Trim.Replace("'", "''") + "%' ")
+                    _filterSTR.Append(" and SRC_DESC like '%" + txtSurgery.Value.Trim.Replace("'", "''") + "%' ")
                 Else
-                    _filterSTR = _filterSTR.Append(" SRC_DESC like '%" + txtSurgery.Value.Trim.Replace("'", "''") + "%' ")
+                    _filterSTR.Append(" SRC_DESC like '%" + txtSurgery.Value.Trim.Replace("'", "''") + "%' ")
                 End If
             End If
 
@@ -365,7 +362,7 @@ Partial Class Theatre_Default
 
                 ' The assessment tiles show only when the setting is exactly "Y", and the setting
                 ' is read only when rows exist.
-                If New TheaterBLL().GetAssessmentEnabled() = "Y" Then
+                If _thBLL.GetAssessmentEnabled() = "Y" Then
                     DivAssPending.Visible = True
                     DivAssComp.Visible = True
                     DivAssDelt.Visible = True
@@ -490,11 +487,7 @@ Partial Class Theatre_Default
     Public Shared Function LoadAjax(ByVal paramData As Dictionary(Of String, String)) As String
 
         Dim _dtList As DataTable
-        Dim _Labrslt As New LabResultBLL
-        _dtList = New DataTable
         Dim str As New StringBuilder
-        str.Append("")
-        Dim _strMSG As String = ""
 
 
         Try
@@ -535,7 +528,6 @@ Partial Class Theatre_Default
                 Case "Machine"
                     Dim _objMachine As New CssdBLL
 
-                    _dtList.Clear()
                     _dtList = _objMachine.GetMachines("R", paramData("sFilter"))
                     ' With no rows this case returns an empty string, unlike Radiologist and
                     ' Medicines, which return a "No Data Found" item.
@@ -554,7 +546,6 @@ Partial Class Theatre_Default
                 Case "ContrastAgent"
                     Dim _objContrast As New RadiologyBLL
 
-                    _dtList.Clear()
                     _dtList = _objContrast.GetContrastsMaster(HttpContext.Current.Session("HoCode"), paramData("sFilter"))
                     If _dtList.Rows.Count > 0 Then
                         str.AppendLine("<Ul>")
@@ -568,7 +559,6 @@ Partial Class Theatre_Default
                 Case "FilimDetails"
                     Dim _obj As New RadiologyBLL
 
-                    _dtList.Clear()
                     _dtList = _obj.GetFilmDetailsMaster(paramData("sFilter"))
                     If _dtList.Rows.Count > 0 Then
                         str.AppendLine("<Ul>")
@@ -580,7 +570,6 @@ Partial Class Theatre_Default
                         str.AppendLine("</Ul>")
                     End If
                 Case "AnaesTypes"
-                    _dtList.Clear()
                     ' The filter is upper-cased in the dictionary itself, so the lookup and the
                     ' highlight both use the upper-case text.
                     paramData("sFilter") = paramData("sFilter").ToUpper()
@@ -599,7 +588,6 @@ Partial Class Theatre_Default
                     End If
 
                 Case "Medicines"
-                    _dtList.Clear()
                     paramData("sFilter") = paramData("sFilter").ToUpper()
                     Dim _obj As New RadiologyBLL
                     ' Medicines also needs the DocCode and Ptno keys.
@@ -734,11 +722,10 @@ Partial Class Theatre_Default
     ''' </summary>
     Private Function IPNoConvert(ByVal _IPNo As String) As String
 
-        Dim _genFunction As New GenFunction
         Try
             ' The year is taken from the current date, so a number typed without its year gets the
             ' current year's prefix.
-            Dim _HoCode As String = Session("HoCode") & _genFunction.GetDateString(Date.Now, "yy")
+            Dim _HoCode As String = Session("HoCode") & _genFn.GetDateString(Date.Now, "yy")
 
             If _IPNo.Trim.Length > 0 Then
                 If _IPNo.Trim.Length = 10 Then
