@@ -628,28 +628,28 @@ Partial Class Theatre_Default
 
                 Dim _entUpdation As New PendingSurreqDTO
 
-                Dim _status As String = CType(_ritm.FindControl("hidStatus"), HtmlControls.HtmlInputHidden).Value.Trim()
-                Dim _originalStatus As String = CType(_ritm.FindControl("hidOldStatus"), HtmlControls.HtmlInputHidden).Value.Trim()
+                Dim _status As String = CType(_ritm.FindControl("hidStatus"), HtmlInputHidden).Value.Trim()
+                Dim _originalStatus As String = CType(_ritm.FindControl("hidOldStatus"), HtmlInputHidden).Value.Trim()
                 ' Only rows whose status differs from hidOldStatus are sent. The compare is on
                 ' trimmed, case-sensitive text.
                 If _status <> _originalStatus Then
-                    _entUpdation.SrSlno = CType(_ritm.FindControl("hidsr_slno"), HtmlControls.HtmlInputHidden).Value.Trim()
+                    _entUpdation.SrSlno = CType(_ritm.FindControl("hidsr_slno"), HtmlInputHidden).Value.Trim()
                     ' CChar keeps the first character of the status value.
-                    _entUpdation.Status = CChar(CType(_ritm.FindControl("hidStatus"), HtmlControls.HtmlInputHidden).Value.Trim())
-                    _entUpdation.Remarks = CType(_ritm.FindControl("hidRemark"), HtmlControls.HtmlInputHidden).Value.Trim()
+                    _entUpdation.Status = CChar(_status)
+                    _entUpdation.Remarks = CType(_ritm.FindControl("hidRemark"), HtmlInputHidden).Value.Trim()
                     lstUpdationList.Add(_entUpdation)
                 End If
 
             Next
 
-            Dim _status1 As Boolean = False
+            Dim _saved As Boolean = False
 
             If lstUpdationList.Count > 0 Then
-                _status1 = _thBLL.SavePendingSurgeryRequestStatus(lstUpdationList)
+                _saved = _thBLL.SavePendingSurgeryRequestStatus(lstUpdationList)
 
                 ' On failure the repeater is not rebound, so the user's unsaved changes stay on
                 ' screen.
-                If _status1 Then
+                If _saved Then
                     _genFn.RunScript(Me, "ShowError('Info','Data saved successfully');", True)
                     FillRepeater()
                     LoadCount()
